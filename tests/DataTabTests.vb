@@ -1,0 +1,37 @@
+Public Class DataTabTests
+    Implements IDisposable
+    Private ReadOnly Form As Main_F = OpenForm()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+    End Sub
+
+    Private Function Convert(Button As Button, Source As String) As String
+        Form.Text_j_Source.Text = Source
+        Click(Button)
+        Return Form.Text_j_result.Text
+    End Function
+
+    <Fact>
+    Public Sub PostDataSplitsIntoLinesAndJoinsBack()
+        Assert.Equal("a=1" & vbCrLf & "b=2" & vbCrLf, Convert(Form.Button_j_POST, "a=1&b=2"))
+        Assert.Equal("a=1&b=2", Convert(Form.Button_z_POST, "a=1" & vbCrLf & "b=2" & vbCrLf))
+    End Sub
+
+    <Fact>
+    Public Sub CookiesSplitIntoLinesAndJoinBack()
+        Assert.Equal("a=1" & vbCrLf & "b=2" & vbCrLf, Convert(Form.Button_j_Cookie, "a=1; b=2"))
+        Assert.Equal("a=1; b=2", Convert(Form.Button_z_Cookie, "a=1" & vbCrLf & "b=2" & vbCrLf))
+    End Sub
+
+    <Fact>
+    Public Sub SwapAndClear()
+        Form.Text_j_Source.Text = "a"
+        Form.Text_j_result.Text = "b"
+        Click(Form.Button_j_exchange)
+        Assert.Equal("b", Form.Text_j_Source.Text)
+        Assert.Equal("a", Form.Text_j_result.Text)
+        Click(Form.Button_j_empty)
+        Assert.Equal("", Form.Text_j_Source.Text & Form.Text_j_result.Text)
+    End Sub
+End Class
