@@ -10,6 +10,22 @@ Public Class TaskTabTests
         Return Form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(Row) String.Join("|", Row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(Cell) Cell.Text))).ToArray()
     End Function
 
+    Private Sub AddTask(Url As String, Optional Data As String = "", Optional Key As String = "", Optional Time As String = "", Optional CaptchaLength As String = "", Optional ReturnText As Boolean = False)
+        Form.Text_m_url.Text = Url
+        Form.Combo_method.SelectedIndex = If(Data = "", 0, 1)
+        Form.Text_m_data.Text = Data
+        Form.Text_m_key.Text = Key
+        Form.Text_m_time.Text = Time
+        Form.Check_cap.Checked = CaptchaLength <> ""
+        Form.Text_cap_len.Text = CaptchaLength
+        Form.Check_return.Checked = ReturnText
+        Click(Form.Button_m_add)
+    End Sub
+
+    Private Function Status(Row As Integer) As String
+        Return Form.ListView1.Items(Row).SubItems(7).Text
+    End Function
+
     <Fact>
     Public Sub AddTasksClearTheBoxesAndTheList()
         Assert.Equal("尚未填写url", Message(Sub() Click(Form.Button_m_add)))
@@ -33,5 +49,38 @@ Public Class TaskTabTests
         Click(Form.Button_m_empty_l)
         Assert.Empty(Rows())
         Assert.Equal(11, Form.ListView1.Columns.Count)
+    End Sub
+
+    <Fact>
+    Public Sub RunGoesThroughTheTasksUntilAKeyIsMissing()
+        Assert.Equal("不存在可操作的任务", Message(Sub() Click(Form.Button_m_start)))
+        Using Server As New LoopbackServer(LoopbackServer.Reply("welcome"), SendTests.Png(), LoopbackServer.Reply("code OK"), LoopbackServer.Reply("nothing"))
+            AddTask(Server.Url & "login", ReturnText:=True)
+            AddTask(Server.Url & "captcha", CaptchaLength:="4")
+            AddTask(Server.Url & "check?c={code}", Data:="code={code}", Key:="OK", Time:="100")
+            AddTask(Server.Url & "next", Key:="MISSING")
+            AddTask(Server.Url & "never")
+            Click(Form.Button_m_start)
+            Assert.True(WaitUntil(Function() Status(1) = "等待输入验证码"))
+            Assert.Equal(New Drawing.Size(3, 2), Form.Picture_cap.Image.Size)
+            Form.Text_cap.Text = "ab12"
+            Assert.True(WaitUntil(Function() Status(3) = "不存在关键词"))
+            Assert.Equal({"访问完成", "访问完成", "访问完成", "不存在关键词", "等待执行"}, Enumerable.Range(0, 5).Select(AddressOf Status))
+            Assert.Contains("welcome" & vbCrLf, Form.Text_echo.Text)
+            Assert.Equal(4, Server.Heads.Count)
+            Assert.StartsWith("POST /check?c=ab12 HTTP/1.1", Server.Heads(2))
+            Assert.Equal("code=ab12", Text.Encoding.UTF8.GetString(Server.Bodies(2)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsARunThatWaits()
+        Using Server As New LoopbackServer(SendTests.Png())
+            AddTask(Server.Url, CaptchaLength:="4")
+            Click(Form.Button_m_start)
+            Assert.True(WaitUntil(Function() Status(0) = "等待输入验证码"))
+            Click(Form.Button_m_stop)
+            Assert.True(WaitUntil(Function() Form.Text_echo.Text.Contains("POST封包模拟提交主线程强制终止完成")))
+        End Using
     End Sub
 End Class
