@@ -618,9 +618,9 @@ Public Class Main_F
             Else
                 一行 = 一行 & "----" & Itme.SubItems(6).Text
             End If
-            一行 = 一行 & "----" & Itme.SubItems(7).Text
             一行 = 一行 & "----" & Itme.SubItems(8).Text
             一行 = 一行 & "----" & Itme.SubItems(9).Text
+            一行 = 一行 & "----" & Itme.SubItems(10).Text
             If ALL_Text = "" Then
                 ALL_Text = 一行
             Else

@@ -100,9 +100,9 @@ Module winhttp
         o_ck_update = ""
         n_ck = Trim(n_ck)
         o_ck = Trim(o_ck) 'cookie 头尾删除空格
-        ' Either side empty returns "", not o_ck, so an empty n_ck clears the cookie.
+        ' With one side empty the other side is returned as it is.
         If n_ck = "" Or o_ck = "" Then
-            Return o_ck_update
+            Return o_ck & n_ck
         End If
         ' Pairs are split on "; " exactly; a value of "" (two quote marks) or "deleted" marks a
         ' cookie as removed and is dropped.
@@ -242,7 +242,7 @@ Module winhttp
                     szRet = szRet & HC
                 ElseIf (wch And &HF800&) = 0 Then
                     '2字节
-                    HC = "%" & Hex(wch \ 64 Or &HC0) & Hex(wch And &H3F Or &H80)
+                    HC = "%" & Hex(wch \ 64 Or &HC0) & "%" & Hex(wch And &H3F Or &H80)
                     szRet = szRet & HC
                 Else
                     '3字节
@@ -267,10 +267,10 @@ Module winhttp
         While code <> ""
             tempnuber = Len(code)
             mychar = Left(code, 1)
-            ' A lead of %C or %B consumes 6 characters, %E consumes 9, and any other escape
+            ' A lead of %C or %D consumes 6 characters, %E consumes 9, and any other escape
             ' consumes 3 and becomes one Chr.
             If mychar = "%" Then
-                If (Mid(code, 2, 1) = "C" Or Mid(code, 2, 1) = "B") Then
+                If (Mid(code, 2, 1) = "C" Or Mid(code, 2, 1) = "D") Then
                     tempdate = Replace(Mid(code, 1, 6), "%", "")
                     myasc = c10ton(CInt(Val("&H" & Hex(CLng(Val("&H" & tempdate)) And 7999))))
                     tempasc = ""

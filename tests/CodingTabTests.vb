@@ -12,6 +12,12 @@ Public Class CodingTabTests
         Return Form.Text_b_result.Text
     End Function
 
+    <Fact>
+    Public Sub Utf8EncodeAndDecode()
+        Assert.Equal("%C3%A9%E4%B8%AD%D0%B0a%20", Convert(Form.Button_UTF8E, "é中аa "))
+        Assert.Equal("é中аa ", Convert(Form.Button_UTF8D, "%C3%A9%E4%B8%AD%D0%B0a%20"))
+    End Sub
+
     ''' <summary>
     ''' The tests run under LANG=zh_CN.GBK, the system code page of a Chinese Windows.
     ''' </summary>

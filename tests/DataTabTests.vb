@@ -25,6 +25,16 @@ Public Class DataTabTests
     End Sub
 
     <Fact>
+    Public Sub CookieMergeUpdatesAndAddsAndTakesAnEmptySide()
+        Form.Text_j_cookie.Text = "b=3; c=4"
+        Assert.Equal("a=1; b=3; c=4", Convert(Form.Button_j_update, "a=1; b=2"))
+        Form.Text_j_cookie.Text = ""
+        Assert.Equal("a=1", Convert(Form.Button_j_update, "a=1"))
+        Form.Text_j_cookie.Text = "a=1"
+        Assert.Equal("a=1", Convert(Form.Button_j_update, ""))
+    End Sub
+
+    <Fact>
     Public Sub SwapAndClear()
         Form.Text_j_Source.Text = "a"
         Form.Text_j_result.Text = "b"

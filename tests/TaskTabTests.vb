@@ -52,9 +52,20 @@ Public Class TaskTabTests
     End Sub
 
     <Fact>
+    Public Sub ExportedListPastesBackAsTheSameRows()
+        AddTask("http://a/login", Data:="u=1", Key:="ok", Time:="100", CaptchaLength:="4")
+        AddTask("http://a/next", ReturnText:=True)
+        Dim Exported = Rows()
+        Assert.Contains("任务文本已经复制到剪辑版", Message(Sub() Click(Form.Button_m_export)))
+        Click(Form.Button_m_empty_l)
+        Click(Form.Button_m_paste)
+        Assert.Equal(Exported, Rows())
+    End Sub
+
+    <Fact>
     Public Sub RunGoesThroughTheTasksUntilAKeyIsMissing()
         Assert.Equal("不存在可操作的任务", Message(Sub() Click(Form.Button_m_start)))
-        Using Server As New LoopbackServer(LoopbackServer.Reply("welcome"), SendTests.Png(), LoopbackServer.Reply("code OK"), LoopbackServer.Reply("nothing"))
+        Using Server As New LoopbackServer(LoopbackServer.Reply("welcome", "Set-Cookie: sid=abc; path=/" & vbCrLf), SendTests.Png(), LoopbackServer.Reply("code OK"), LoopbackServer.Reply("nothing"))
             AddTask(Server.Url & "login", ReturnText:=True)
             AddTask(Server.Url & "captcha", CaptchaLength:="4")
             AddTask(Server.Url & "check?c={code}", Data:="code={code}", Key:="OK", Time:="100")
@@ -70,6 +81,8 @@ Public Class TaskTabTests
             Assert.Equal(4, Server.Heads.Count)
             Assert.StartsWith("POST /check?c=ab12 HTTP/1.1", Server.Heads(2))
             Assert.Equal("code=ab12", Text.Encoding.UTF8.GetString(Server.Bodies(2)))
+            Assert.Contains("Cookie: sid=abc" & vbCrLf, Server.Heads(1))
+            Assert.Contains("Cookie: sid=abc" & vbCrLf, Server.Heads(2))
         End Using
     End Sub
 
