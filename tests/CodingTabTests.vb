@@ -1,10 +1,5 @@
 Public Class CodingTabTests
-    Implements IDisposable
-    Private ReadOnly Form As Main_F = OpenForm()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
-    End Sub
+    Inherits FormTest
 
     Private Function Convert(Button As Button, Source As String) As String
         Form.Text_b_Source.Text = Source

@@ -95,3 +95,15 @@ Module FormDriver
         Action()
     End Sub
 End Module
+
+''' <summary>
+''' Each test gets a new shown Main_F, closed after it.
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+    Protected ReadOnly Form As Main_F = OpenForm()
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+    End Sub
+End Class

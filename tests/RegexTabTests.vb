@@ -1,10 +1,5 @@
 Public Class RegexTabTests
-    Implements IDisposable
-    Private ReadOnly Form As Main_F = OpenForm()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
-    End Sub
+    Inherits FormTest
 
     <Fact>
     Public Sub MatchGivesOneRowPerMatchWithItsGroups()

@@ -1,10 +1,5 @@
 Public Class TaskTabTests
-    Implements IDisposable
-    Private ReadOnly Form As Main_F = OpenForm()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
-    End Sub
+    Inherits FormTest
 
     Private Function Rows() As String()
         Return Form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(Row) String.Join("|", Row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(Cell) Cell.Text))).ToArray()
@@ -65,7 +60,7 @@ Public Class TaskTabTests
     <Fact>
     Public Sub RunGoesThroughTheTasksUntilAKeyIsMissing()
         Assert.Equal("不存在可操作的任务", Message(Sub() Click(Form.Button_m_start)))
-        Using Server As New LoopbackServer(LoopbackServer.Reply("welcome", "Set-Cookie: sid=abc; path=/" & vbCrLf), SendTests.Png(), LoopbackServer.Reply("code OK"), LoopbackServer.Reply("nothing"))
+        Using Server As New LoopbackServer(LoopbackServer.Reply("welcome", "Set-Cookie: sid=abc; path=/" & vbCrLf), PostTabTests.Png(), LoopbackServer.Reply("code OK"), LoopbackServer.Reply("nothing"))
             AddTask(Server.Url & "login", ReturnText:=True)
             AddTask(Server.Url & "captcha", CaptchaLength:="4")
             AddTask(Server.Url & "check?c={code}", Data:="code={code}", Key:="OK", Time:="100")
@@ -88,7 +83,7 @@ Public Class TaskTabTests
 
     <Fact>
     Public Sub StopEndsARunThatWaits()
-        Using Server As New LoopbackServer(SendTests.Png())
+        Using Server As New LoopbackServer(PostTabTests.Png())
             AddTask(Server.Url, CaptchaLength:="4")
             Click(Form.Button_m_start)
             Assert.True(WaitUntil(Function() Status(0) = "等待输入验证码"))

@@ -1,8 +1,7 @@
 Imports System.Net, System.Net.NetworkInformation, System.Net.Sockets
 
 Public Class TranslateTabTests
-    Implements IDisposable
-    Private ReadOnly Form As Main_F = OpenForm()
+    Inherits FormTest
     Private ReadOnly MachineProxy As IWebProxy = WebRequest.DefaultWebProxy
 
     ''' <summary>
@@ -26,9 +25,9 @@ Public Class TranslateTabTests
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1:" & StandInPort)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         WebRequest.DefaultWebProxy = MachineProxy
-        Form.Close()
+        MyBase.Dispose()
     End Sub
 
     <Fact>
