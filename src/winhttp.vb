@@ -461,9 +461,10 @@ Module winhttp
 
     Public Function Usc2_Ansi(Str As String)
         Dim Jse As Object
-        ' Backslash is escaped first so the escapes added next are not doubled; the text must sit
-        ' inside a single-quoted script literal.
-        Dim SafeStr As String = Replace(Replace(Replace(Replace(Str, "\", "\\"), "'", "\'"), vbCr, "\r"), vbLf, "\n")
+        ' The \u form that Ansi_Usc2 gives is turned back into %u for unescape; then backslash is
+        ' escaped first so the escapes added next are not doubled, as the text sits inside a
+        ' single-quoted script literal.
+        Dim SafeStr As String = Replace(Replace(Replace(Replace(Replace(Str, "\u", "%u"), "\", "\\"), "'", "\'"), vbCr, "\r"), vbLf, "\n")
         Jse = New JScript
         Jse.Initialization("function xx(){var x='" & SafeStr & "';return unescape(x);}")
         Return Jse.Eval("xx()")

@@ -51,8 +51,9 @@ Public Class CodingTabTests
 
     <Fact>
     Public Sub AnsiToUsc2AndBack()
-        Assert.Equal("\u4E2Da", Convert(Form.Button_AnsiTousc2, "中a"))
-        Assert.Equal("中a", Convert(Form.Button_usc2Toansi, "%u4E2Da"))
+        Dim Usc2 As String = Convert(Form.Button_AnsiTousc2, "中a ")
+        Assert.Equal("\u4E2Da%20", Usc2)
+        Assert.Equal("中a ", Convert(Form.Button_usc2Toansi, Usc2))
     End Sub
 
     <Fact>
