@@ -63,8 +63,9 @@ Module winhttp
                     Next
                 End If
             End If
-            ' Len counts the characters of Data.
-            HttpReq.SetRequestHeader("Content-Length", Len(Data))
+            ' The length is that of the body that send writes below: none for GET, else Send_byte or
+            ' Data as UTF-8.
+            HttpReq.SetRequestHeader("Content-Length", If(Method = "GET", 0, If(Send_byte Is Nothing, Encoding.UTF8.GetByteCount(Data), Send_byte.Length)))
             If Cookie <> "Nothing" And Cookie <> "" Then
                 HttpReq.SetRequestHeader("Cookie", Cookie)
             Else
@@ -126,20 +127,21 @@ Module winhttp
                     tmp_v = Right(x, Len(x) - InStr(x, "="))
                     If tmp_v <> """""" And tmp_v <> "deleted" Then
                         tmp_k = Left(x, InStr(x, "="))
-                        j = InStr(o_ck_update, tmp_k)
+                        j = InStr("; " & o_ck_update, "; " & tmp_k)
                         If j = 0 Then
                             o_ck_update = o_ck_update & "; " & y(i)
                         Else
-                            ' Example: with "a=1; b=2" and key "a=", j is 1 and this leaves "1;
-                            ' b=2"; the next lines cut it at ";" to "a=1", and that text is
-                            ' replaced by the new pair.
+                            ' The key is found only at the start of a pair, so "a=" does not
+                            ' match inside "ba=1". Example: with "a=1; b=2" and key "a=", j is 1
+                            ' and this leaves "1; b=2"; the next lines cut it at ";" to "a=1",
+                            ' and that text, at j, is replaced by the new pair.
                             tmp_v = Right(o_ck_update, Len(o_ck_update) - j - Len(tmp_k) + 1)
                             If InStr(tmp_v, ";") = 0 Then
                                 tmp_v = tmp_k & tmp_v
                             Else
                                 tmp_v = tmp_k & Left(tmp_v, InStr(tmp_v, ";") - 1)
                             End If
-                            o_ck_update = o_ck_update.Replace(tmp_v, y(i))
+                            o_ck_update = Left(o_ck_update, j - 1) & y(i) & Mid(o_ck_update, j + Len(tmp_v))
                         End If
                     End If
                 Next
@@ -147,7 +149,7 @@ Module winhttp
                 tmp_v = Right(n_ck, Len(n_ck) - InStr(n_ck, "="))
                 If tmp_v <> """""" And tmp_v <> "deleted" Then
                     tmp_k = Left(n_ck, InStr(n_ck, "="))
-                    j = InStr(o_ck_update, tmp_k)
+                    j = InStr("; " & o_ck_update, "; " & tmp_k)
                     If j = 0 Then
                         o_ck_update = o_ck_update & "; " & n_ck
                     Else
@@ -157,7 +159,7 @@ Module winhttp
                         Else
                             tmp_v = tmp_k & Left(tmp_v, InStr(tmp_v, ";") - 1)
                         End If
-                        o_ck_update = o_ck_update.Replace(tmp_v, n_ck)
+                        o_ck_update = Left(o_ck_update, j - 1) & n_ck & Mid(o_ck_update, j + Len(tmp_v))
                     End If
                 End If
             End If
@@ -172,18 +174,18 @@ Module winhttp
         i = InStr(str, "Set-Cookie: ")       '先检查有没有 Set-Cookie
         If i = 0 Then Return ""
         str = Right(str, Len(str) - i + 1)   '修剪数据，定位到第一个Set-Cookie
-        j = InStr(str, "; ")                 '检查一个Set-Cookie的范围
-        ' "Set-Cookie:" is 11 characters, so each piece starts at the space and ends at the ";".
-        ' Example: "Set-Cookie: a=1; path=/" gives " a=1;".
-        s = Mid(str, 12, j - 11)         '得到第一条Set-Cookie并返回
+        j = InStr(Split(str, vbCrLf)(0) & "; ", "; ") '检查一个Set-Cookie的范围
+        ' "Set-Cookie:" is 11 characters, so each piece starts at the space and ends at the ";" or,
+        ' with no attributes, at the line's end. Example: "Set-Cookie: a=1; path=/" gives " a=1;".
+        s = Mid(str, 12, j - 12) & ";"   '得到第一条Set-Cookie并返回
         GetCookie = s
         Do
             str = Right(str, Len(str) - j)   '如果有更多的Set-Cookie需要继续处理，没有则都处理过了
             i = InStr(str, "Set-Cookie: ")
             If i = 0 Then Exit Do
             str = Right(str, Len(str) - i + 1)
-            j = InStr(str, ";")
-            s = Mid(str, 12, j - 11)
+            j = InStr(Split(str, vbCrLf)(0) & ";", ";")
+            s = Mid(str, 12, j - 12) & ";"
             GetCookie = GetCookie & s
         Loop
         ' Drops the final ";" and the leading space, so " a=1; b=2;" becomes "a=1; b=2".
@@ -369,7 +371,7 @@ Module winhttp
         i = LBound(byAsc)
         tmp = UBound(byAsc)
         Do While i <= tmp
-            szRet = szRet & "%" & Hex(byAsc(i))
+            szRet = szRet & "%" & Right("0" & Hex(byAsc(i)), 2)
             i = i + 1
         Loop
         Return szRet
@@ -401,8 +403,8 @@ Module winhttp
             temp1 = strSource
         End If
         Debug.Print(temp1)
-        ' ASCIIEncoding turns every non-ASCII character into "?" before hashing.
-        Buffer = New System.Text.ASCIIEncoding().GetBytes(temp1)
+        ' The text is hashed in the system code page, GBK on a Chinese Windows, as GBKEncode reads it.
+        Buffer = System.Text.Encoding.Default.GetBytes(temp1)
         Hash = CType(System.Security.Cryptography.CryptoConfig.CreateFromName("MD5"), System.Security.Cryptography.HashAlgorithm).ComputeHash(Buffer)
         tmpByte = ""
         Select Case Code
@@ -451,7 +453,7 @@ Module winhttp
             If IsNothing(intTime) Or IsNumeric(intTimeZone) = False Then intTimeZone = 0
             ' Keeps the first 10 digits, so a 13-digit millisecond value like 1500000000123 is
             ' read as 1500000000 seconds.
-            If Len(intTime) > 10 Then intTime = Left(intTime, 10)
+            If Len(CStr(intTime)) > 10 Then intTime = Left(intTime, 10)
             Dim dtmStart As Object
             dtmStart = DateAdd("s", intTime, "1970-1-1 0:0:0")
             ' The zone offset in hours is added after the seconds.

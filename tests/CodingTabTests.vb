@@ -18,8 +18,8 @@ Public Class CodingTabTests
     ''' </summary>
     <Fact>
     Public Sub GbkEncodeAndDecode()
-        Assert.Equal("%D6%D0%61", Convert(Form.Button_GBKE, "中a"))
-        Assert.Equal("中a", Convert(Form.Button_GBKD, "%D6%D0%61"))
+        Assert.Equal("%D6%D0%09%61", Convert(Form.Button_GBKE, "中" & vbTab & "a"))
+        Assert.Equal("中" & vbTab & "a", Convert(Form.Button_GBKD, "%D6%D0%09%61"))
     End Sub
 
     <Fact>
@@ -29,8 +29,9 @@ Public Class CodingTabTests
     End Sub
 
     <Fact>
-    Public Sub Md5Gives32HexDigits()
+    Public Sub Md5Gives32HexDigitsOfTheTextInTheSystemCodePage()
         Assert.Equal("900150983cd24fb0d6963f7d28e17f72", Convert(Form.Button_MD5, "abc"))
+        Assert.Equal("d8b716e5b5c2246ae30fcbd5483c4e32", Convert(Form.Button_MD5, "中a"))
     End Sub
 
     <Fact>

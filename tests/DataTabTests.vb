@@ -20,9 +20,13 @@ Public Class DataTabTests
     End Sub
 
     <Fact>
-    Public Sub CookieMergeUpdatesAndAddsAndTakesAnEmptySide()
+    Public Sub CookieMergeUpdatesWholeNamesAndAddsAndTakesAnEmptySide()
         Form.Text_j_cookie.Text = "b=3; c=4"
         Assert.Equal("a=1; b=3; c=4", Convert(Form.Button_j_update, "a=1; b=2"))
+        Form.Text_j_cookie.Text = "a=3; c=4"
+        Assert.Equal("ba=1; a=3; c=4", Convert(Form.Button_j_update, "ba=1; a=1"))
+        Form.Text_j_cookie.Text = "a=3"
+        Assert.Equal("ba=1; a=3", Convert(Form.Button_j_update, "ba=1; a=1"))
         Form.Text_j_cookie.Text = ""
         Assert.Equal("a=1", Convert(Form.Button_j_update, "a=1"))
         Form.Text_j_cookie.Text = "a=1"

@@ -31,7 +31,7 @@ Public Class PostTabTests
     End Sub
     <Fact>
     Public Sub GetSendsHeaderLinesAndCookiesAndShowsTheReply()
-        Using Server As New LoopbackServer(LoopbackServer.Reply("你好 reply", "Set-Cookie: a=1; path=/" & vbCrLf & "Set-Cookie: b=2; path=/" & vbCrLf))
+        Using Server As New LoopbackServer(LoopbackServer.Reply("你好 reply", "Set-Cookie: c=3" & vbCrLf & "Set-Cookie: a=1; path=/" & vbCrLf & "Set-Cookie: b=2; path=/" & vbCrLf))
             Form.Text_Url.Text = Server.Url & "page?q=1"
             Form.Text_Header.Text = "X-Test: 1" & vbCrLf & "Referer: http://r/"
             Form.Text_Cookies.Text = "k=v"
@@ -43,7 +43,7 @@ Public Class PostTabTests
             Assert.Contains("Cookie: k=v" & vbCrLf, Server.Heads(0))
             Assert.Equal("你好 reply", Form.Text_return.Text)
             Assert.Contains("Set-Cookie: b=2; path=/" & vbCrLf, Form.Text_SetHeader.Text)
-            Assert.Equal("a=1; b=2", Form.Text_setcookies.Text)
+            Assert.Equal("c=3; a=1; b=2", Form.Text_setcookies.Text)
         End Using
     End Sub
 
