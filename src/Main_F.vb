@@ -36,10 +36,12 @@ Public Class Main_F
         End With
     End Sub
     Private Sub Button_send_Click(sender As Object, e As EventArgs) Handles Button_send.Click
-        ' A file path is required only when upload is ticked. Without it the request is sent as
-        ' plain GET or POST.
+        ' A file path, and "{byte}" in the data to mark its place, are required only when upload
+        ' is ticked. Unticked, the request is sent as plain GET or POST.
         If Check_send.Checked And Text_Flie.Text = "" Then
             MsgBox("尚未选择要提交的文件", , "温馨提示")
+        ElseIf Check_send.Checked And InStr(Text_Data.Text, "{byte}") = 0 Then
+            MsgBox("提交数据里面没有{byte}", , "温馨提示")
         Else
             ' Lets Http_Send and POST_test write to controls straight from their worker threads.
             ' Echo_text and the status cells rely on this.
@@ -64,60 +66,65 @@ Public Class Main_F
         End If
         '--------------------------------------------------------执行-2----USERIP代理
         If istrue Then
-            Dim Return_data As Byte()
-            Dim userip As String
-            ' The proxy is used only when the box is ticked and the text holds ":", as in
-            ' host:port. Otherwise "" means no proxy.
-            If Check_IP.Checked And InStr(Text_IP.Text, ":") <> 0 Then
-                userip = Text_IP.Text
-            Else
-                userip = ""
-            End If
-            If Check_send.Checked Then
-                '--------------------------------------------------------执行-3--普通POST-附带文件数据
-                Dim strToByteConverter As New System.Text.UTF8Encoding() ' Create the string-to-byte[] converter.
-                Dim PostData = Text_Data.Text
-                Dim inputBytes As Byte()
-                Dim firstbytes As String
-                Dim seconfbytes As String
-                inputBytes = Read_File(Text_Flie.Text)
-                ' Text_Data must contain "{byte}", or InStr returns 0 and Left gets -1 and throws.
-                ' Only the first "{byte}" counts. Example: "a{byte}bc" gives InStr = 2, so Left
-                ' keeps 1 char, "a".
-                firstbytes = Strings.Left(PostData, InStr(PostData, "{byte}", CompareMethod.Binary) - 1)
-                ' "{byte}" is 6 chars, so Len - pos - 5 is the count after the marker. For
-                ' "a{byte}bc" that is 9 - 2 - 5 = 2, giving "bc".
-                seconfbytes = Strings.Right(PostData, Len(PostData) - InStr(PostData, "{byte}", CompareMethod.Binary) - 5)
-                Dim firstByte As Byte() = strToByteConverter.GetBytes(firstbytes) ' Convert firstbytes to byte[].
-                ' Only the text parts go through UTF-8. The file bytes are spliced in as read, so
-                ' binary uploads stay byte-exact.
-                Dim byte_1 As Byte() = firstByte.Concat(inputBytes).ToArray() ' Concatenate firstByte and inputBytes.
-                Dim byte_2 As Byte() = byte_1.Concat(strToByteConverter.GetBytes(seconfbytes)).ToArray() ' Concatenate byte_1 and seconfbytes.
-                If type_method.SelectedIndex = 0 Then
-                    '--------------------------------------------------------执行-4--返回图片
-                    Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, "", Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip, byte_2)
+            ' A failed request, such as an unreachable host, or a reply that is no image while
+            ' 返回图片 is ticked, is shown in a message and not left to end the program.
+            Try
+                Dim Return_data As Byte()
+                Dim userip As String
+                ' The proxy is used only when the box is ticked and the text holds ":", as in
+                ' host:port. Otherwise "" means no proxy.
+                If Check_IP.Checked And InStr(Text_IP.Text, ":") <> 0 Then
+                    userip = Text_IP.Text
                 Else
-                    '--------------------------------------------------------执行-4--返回图片
-                    Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, "", Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip, byte_2)
+                    userip = ""
                 End If
-            Else
-                If type_method.SelectedIndex = 0 Then
-                    '--------------------------------------------------------执行-3--普通GET
-                    Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, "", Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip)
+                If Check_send.Checked Then
+                    '--------------------------------------------------------执行-3--普通POST-附带文件数据
+                    Dim strToByteConverter As New System.Text.UTF8Encoding() ' Create the string-to-byte[] converter.
+                    Dim PostData = Text_Data.Text
+                    Dim inputBytes As Byte()
+                    Dim firstbytes As String
+                    Dim seconfbytes As String
+                    inputBytes = Read_File(Text_Flie.Text)
+                    ' Button_send_Click has made sure that Text_Data holds "{byte}"; only the first
+                    ' counts. Example: "a{byte}bc" gives InStr = 2, so Left keeps 1 char, "a".
+                    firstbytes = Strings.Left(PostData, InStr(PostData, "{byte}", CompareMethod.Binary) - 1)
+                    ' "{byte}" is 6 chars, so Len - pos - 5 is the count after the marker. For
+                    ' "a{byte}bc" that is 9 - 2 - 5 = 2, giving "bc".
+                    seconfbytes = Strings.Right(PostData, Len(PostData) - InStr(PostData, "{byte}", CompareMethod.Binary) - 5)
+                    Dim firstByte As Byte() = strToByteConverter.GetBytes(firstbytes) ' Convert firstbytes to byte[].
+                    ' Only the text parts go through UTF-8. The file bytes are spliced in as read, so
+                    ' binary uploads stay byte-exact.
+                    Dim byte_1 As Byte() = firstByte.Concat(inputBytes).ToArray() ' Concatenate firstByte and inputBytes.
+                    Dim byte_2 As Byte() = byte_1.Concat(strToByteConverter.GetBytes(seconfbytes)).ToArray() ' Concatenate byte_1 and seconfbytes.
+                    If type_method.SelectedIndex = 0 Then
+                        '--------------------------------------------------------执行-4--返回图片
+                        Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, "", Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip, byte_2)
+                    Else
+                        '--------------------------------------------------------执行-4--返回图片
+                        Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, "", Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip, byte_2)
+                    End If
                 Else
-                    '--------------------------------------------------------执行-3--普通POST
-                    Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, Text_Data.Text, Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip)
+                    If type_method.SelectedIndex = 0 Then
+                        '--------------------------------------------------------执行-3--普通GET
+                        Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, "", Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip)
+                    Else
+                        '--------------------------------------------------------执行-3--普通POST
+                        Return_data = winHttpGetResponse(Text_Url.Text, type_method.Text, Text_Data.Text, Text_Cookies.Text, setcookies, Text_Header.Text, setheader, response, userip)
+                    End If
                 End If
-            End If
-            Text_setcookies.Text = setcookies
-            Text_SetHeader.Text = setheader
-            ' With "返回图片" ticked, the response bytes are decoded as an image and the text box is
-            ' left as it was.
-            If Not Check_r_cap.Checked Then
-                Text_return.Text = response
-            Else
-                Picture_code.Image = GetImageFromByteArray(Return_data)
-            End If
+                Text_setcookies.Text = setcookies
+                Text_SetHeader.Text = setheader
+                ' With "返回图片" ticked, the response bytes are decoded as an image and the text box is
+                ' left as it was.
+                If Not Check_r_cap.Checked Then
+                    Text_return.Text = response
+                Else
+                    Picture_code.Image = GetImageFromByteArray(Return_data)
+                End If
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.OkOnly, "错误提示")
+            End Try
         End If
     End Sub
     '--------------------------------------------------------执行-6--发送返回文本到编码转换
@@ -686,8 +693,10 @@ Public Class Main_F
         End If
     End Sub
     Private Sub Button_m_start_Click(sender As Object, e As EventArgs) Handles Button_m_start.Click
-        ' An empty task list starts no thread.
-        If ListView1.Items.Count > 0 Then
+        ' An empty task list, or a run still going, starts no thread.
+        If M_Run IsNot Nothing AndAlso M_Run.IsAlive Then
+            MsgBox("任务正在执行，请先终止任务", , "温馨提示")
+        ElseIf ListView1.Items.Count > 0 Then
             Control.CheckForIllegalCrossThreadCalls = False
             M_Run = New Thread(New ThreadStart(AddressOf POST_test))
             M_Run.Start()
@@ -765,6 +774,9 @@ Public Class Main_F
             Next
         Catch ex As ThreadAbortException
             Echo_text("POST封包模拟提交主线程强制终止完成")
+        Catch ex As Exception
+            ' A failed task, such as an unreachable host, ends the run here and not the program.
+            Echo_text("POST封包模拟提交出错，跳出线程：" & ex.Message)
         End Try
     End Sub
     Private Sub Button_m_stop_Click(sender As Object, e As EventArgs) Handles Button_m_stop.Click

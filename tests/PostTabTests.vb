@@ -48,11 +48,15 @@ Public Class PostTabTests
     End Sub
 
     <Fact>
-    Public Sub EmptyUrlAndUrlWithoutHttpAreRefused()
+    Public Sub BadUrlsAreRefusedAndAnUnreachableHostIsReported()
         Form.Text_Url.Text = ""
         Assert.Equal("尚未填写URL地址", Message(Sub() Click(Form.Button_send)))
         Form.Text_Url.Text = "www.baidu.com"
         Assert.Equal("URL地址不规范", Message(Sub() Click(Form.Button_send)))
+        Using Closed As New LoopbackServer()
+            Form.Text_Url.Text = Closed.Url
+        End Using
+        Assert.Contains("refused", Message(Sub() Click(Form.Button_send)))
     End Sub
 
     <Fact>
@@ -91,6 +95,8 @@ Public Class PostTabTests
         File.WriteAllBytes(Upload, {0, 255, 13, 10, 128})
         PickFile(Sub() Click(Form.Button_Open), Upload)
         Assert.Equal(Upload, Form.Text_Flie.Text)
+        Form.Text_Data.Text = "a=1"
+        Assert.Equal("提交数据里面没有{byte}", Message(Sub() Click(Form.Button_send)))
         Using Server As New LoopbackServer(LoopbackServer.Reply("uploaded"))
             Form.Text_Url.Text = Server.Url
             Form.type_method.SelectedIndex = 1

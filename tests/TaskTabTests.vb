@@ -91,4 +91,14 @@ Public Class TaskTabTests
             Assert.True(WaitUntil(Function() Form.Text_echo.Text.Contains("POST封包模拟提交主线程强制终止完成")))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AnUnreachableHostEndsTheRunWithItsError()
+        Using Closed As New LoopbackServer()
+            AddTask(Closed.Url)
+        End Using
+        Click(Form.Button_m_start)
+        Assert.True(WaitUntil(Function() Form.Text_echo.Text.Contains("POST封包模拟提交出错")))
+        Assert.Contains("refused", Form.Text_echo.Text)
+    End Sub
 End Class
