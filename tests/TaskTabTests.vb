@@ -69,8 +69,12 @@ Public Class TaskTabTests
             Click(Form.Button_m_start)
             Assert.True(WaitUntil(Function() Status(1) = "等待输入验证码"))
             Assert.Equal(New Drawing.Size(3, 2), Form.Picture_cap.Image.Size)
-            Form.Text_cap.Text = "ab12"
-            Assert.True(WaitUntil(Function() Status(3) = "不存在关键词"))
+            ' The run clears the box just after it shows the prompt, so the code is typed again
+            ' while the box is empty, as a user would.
+            Assert.True(WaitUntil(Function()
+                                      If Form.Text_cap.Text = "" Then Form.Text_cap.Text = "ab12"
+                                      Return Status(3) = "不存在关键词"
+                                  End Function))
             Assert.Equal({"访问完成", "访问完成", "访问完成", "不存在关键词", "等待执行"}, Enumerable.Range(0, 5).Select(AddressOf Status))
             Assert.Contains("welcome" & vbCrLf, Form.Text_echo.Text)
             Assert.Equal(4, Server.Heads.Count)
