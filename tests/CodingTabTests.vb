@@ -61,11 +61,6 @@ Public Class CodingTabTests
     Public Sub SwapClearAndAnEmptySourceDoesNothing()
         Form.Text_b_result.Text = "b"
         Assert.Equal("b", Convert(Form.Button_MD5, ""))
-        Form.Text_b_Source.Text = "a"
-        Click(Form.Button_b_exchange)
-        Assert.Equal("b", Form.Text_b_Source.Text)
-        Assert.Equal("a", Form.Text_b_result.Text)
-        Click(Form.Button_b_empty)
-        Assert.Equal("", Form.Text_b_Source.Text & Form.Text_b_result.Text)
+        FormDriver.SwapAndClear(Form.Text_b_Source, Form.Text_b_result, Form.Button_b_exchange, Form.Button_b_empty)
     End Sub
 End Class

@@ -35,12 +35,6 @@ Public Class DataTabTests
 
     <Fact>
     Public Sub SwapAndClear()
-        Form.Text_j_Source.Text = "a"
-        Form.Text_j_result.Text = "b"
-        Click(Form.Button_j_exchange)
-        Assert.Equal("b", Form.Text_j_Source.Text)
-        Assert.Equal("a", Form.Text_j_result.Text)
-        Click(Form.Button_j_empty)
-        Assert.Equal("", Form.Text_j_Source.Text & Form.Text_j_result.Text)
+        FormDriver.SwapAndClear(Form.Text_j_Source, Form.Text_j_result, Form.Button_j_exchange, Form.Button_j_empty)
     End Sub
 End Class

@@ -47,6 +47,26 @@ Module FormDriver
     End Function
 
     ''' <summary>
+    ''' Each row of the list as its cells' texts joined by "|".
+    ''' </summary>
+    Function Rows(List As ListView) As String()
+        Return List.Items.Cast(Of ListViewItem)().Select(Function(Row) String.Join("|", Row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(Cell) Cell.Text))).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Clicks the swap button, then the clear button, of a tab whose two boxes hold "a" and "b".
+    ''' </summary>
+    Sub SwapAndClear(Source As TextBox, Result As TextBox, Exchange As Button, Empty As Button)
+        Source.Text = "a"
+        Result.Text = "b"
+        Click(Exchange)
+        Assert.Equal("b", Source.Text)
+        Assert.Equal("a", Result.Text)
+        Click(Empty)
+        Assert.Equal("", Source.Text & Result.Text)
+    End Sub
+
+    ''' <summary>
     ''' Runs the action and returns the text of the message box that it raises, closing the box;
     ''' Nothing when none comes.
     ''' </summary>

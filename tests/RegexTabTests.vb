@@ -9,8 +9,7 @@ Public Class RegexTabTests
         Assert.Equal("3", Form.Label_m_num.Text)
         Assert.Equal("2", Form.Label_z_num.Text)
         Assert.Equal(4, Form.ListView_result.Columns.Count)
-        Dim Rows = Form.ListView_result.Items.Cast(Of ListViewItem)().Select(Function(Row) String.Join("|", Row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(Cell) Cell.Text)))
-        Assert.Equal({"1|a1|a|1", "2|b22|b|22", "3|c333|c|333"}, Rows.ToArray())
+        Assert.Equal({"1|a1|a|1", "2|b22|b|22", "3|c333|c|333"}, Rows(Form.ListView_result))
     End Sub
 
     <Fact>

@@ -1,10 +1,6 @@
 Public Class TaskTabTests
     Inherits FormTest
 
-    Private Function Rows() As String()
-        Return Form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(Row) String.Join("|", Row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(Cell) Cell.Text))).ToArray()
-    End Function
-
     Private Sub AddTask(Url As String, Optional Data As String = "", Optional Key As String = "", Optional Time As String = "", Optional CaptchaLength As String = "", Optional ReturnText As Boolean = False)
         Form.Text_m_url.Text = Url
         Form.Combo_method.SelectedIndex = If(Data = "", 0, 1)
@@ -38,11 +34,11 @@ Public Class TaskTabTests
         Form.Check_return.Checked = True
         Click(Form.Button_m_add)
         Assert.Equal({"1|http://a/login|POST|u=1|X-A: 1&vbcrlf&X-B: 2|ok|100|等待执行|真|4|假",
-                      "2|http://a/login|GET||X-A: 1&vbcrlf&X-B: 2|ok|100|等待执行|假|0|真"}, Rows())
+                      "2|http://a/login|GET||X-A: 1&vbcrlf&X-B: 2|ok|100|等待执行|假|0|真"}, Rows(Form.ListView1))
         Click(Form.Button_m_empty_e)
         Assert.Equal("", Form.Text_m_url.Text & Form.Text_m_data.Text & Form.Text_m_header.Text & Form.Text_m_key.Text & Form.Text_m_time.Text)
         Click(Form.Button_m_empty_l)
-        Assert.Empty(Rows())
+        Assert.Empty(Rows(Form.ListView1))
         Assert.Equal(11, Form.ListView1.Columns.Count)
     End Sub
 
@@ -50,11 +46,11 @@ Public Class TaskTabTests
     Public Sub ExportedListPastesBackAsTheSameRows()
         AddTask("http://a/login", Data:="u=1", Key:="ok", Time:="100", CaptchaLength:="4")
         AddTask("http://a/next", ReturnText:=True)
-        Dim Exported = Rows()
+        Dim Exported = Rows(Form.ListView1)
         Assert.Contains("任务文本已经复制到剪辑版", Message(Sub() Click(Form.Button_m_export)))
         Click(Form.Button_m_empty_l)
         Click(Form.Button_m_paste)
-        Assert.Equal(Exported, Rows())
+        Assert.Equal(Exported, Rows(Form.ListView1))
     End Sub
 
     <Fact>

@@ -48,12 +48,6 @@ Public Class TranslateTabTests
 
     <Fact>
     Public Sub SwapAndClear()
-        Form.Text_Source.Text = "你好"
-        Form.Text_Result.Text = "hello"
-        Click(Form.Button_exchange)
-        Assert.Equal("hello", Form.Text_Source.Text)
-        Assert.Equal("你好", Form.Text_Result.Text)
-        Click(Form.Button_f_empty)
-        Assert.Equal("", Form.Text_Source.Text & Form.Text_Result.Text)
+        FormDriver.SwapAndClear(Form.Text_Source, Form.Text_Result, Form.Button_exchange, Form.Button_f_empty)
     End Sub
 End Class
