@@ -310,117 +310,117 @@ Public Class Main_F
         Dim s As String = rrr.Get_m_value(1)
         Select Case CInt(s)
             Case 1
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("将下一个字符标记为特殊字符或字面值。") & vbCrLf & ("例如""n""与字符""n""匹配。""\n""与换行符匹配。序列""\\""与""\""匹配对面，""\(""与""(""匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "将下一个字符标记为特殊字符或字面值。" & vbCrLf & "例如""n""与字符""n""匹配。""\n""与换行符匹配。序列""\\""与""\""匹配对面，""\(""与""(""匹配。"
             Case 6
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配输入的开始位置。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配输入的开始位置。"
             Case 7
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配输入的结尾。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配输入的结尾。"
             Case 8
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配前一个字符零次或几次。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配前一个字符零次或几次。"
             Case 9
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配前一个字符一次或多次。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配前一个字符一次或多次。"
             Case 10
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配前一个字符零次或一次。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配前一个字符零次或一次。"
             Case 11
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配换行符以外的任何字符。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配换行符以外的任何字符。"
             Case 12
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与模式匹配并记住匹配。匹配的子字符串可以从作为结果的Matches集合中使用Item[0]...[n]取得。如果要匹配括号字符(和)，可使用""\(""或""\"")""。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与模式匹配并记住匹配。匹配的子字符串可以从作为结果的Matches集合中使用Item[0]...[n]取得。如果要匹配括号字符(和)，可使用""\(""或""\"")""。"
             Case 13
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配x或y。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配x或y。"
             Case 14
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("n为非负的整数。匹配恰好n次。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "n为非负的整数。匹配恰好n次。"
             Case 15
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("n为非负的整数。匹配至少n次。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "n为非负的整数。匹配至少n次。"
             Case 16
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("m和n为非负的整数。匹配至少n次，至多m次。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "m和n为非负的整数。匹配至少n次，至多m次。"
             Case 17
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("一个字符集。与括号中字符的其中之一匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "一个字符集。与括号中字符的其中之一匹配。"
             Case 18
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("一个否定的字符集。匹配不在此括号中的任何字符。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "一个否定的字符集。匹配不在此括号中的任何字符。"
             Case 19
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配0-9之间的任意1个数字。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配0-9之间的任意1个数字。"
             Case 20
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("表示某个范围内的字符。与指定区间内的任何字符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "表示某个范围内的字符。与指定区间内的任何字符匹配。"
             Case 21
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("表示某个范围内的字符。与指定区间内的任何字符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "表示某个范围内的字符。与指定区间内的任何字符匹配。"
             Case 22
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("否定的字符区间。与不在指定区间内的字符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "否定的字符区间。与不在指定区间内的字符匹配。"
             Case 23
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与单词的边界匹配，即单词与空格之间的位置。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与单词的边界匹配，即单词与空格之间的位置。"
             Case 24
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与非单词边界匹配。""ea*r\B""与""neverearly""中的""ear""匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与非单词边界匹配。""ea*r\B""与""neverearly""中的""ear""匹配。"
             Case 25
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与一个数字字符匹配。等价于[0-9]。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与一个数字字符匹配。等价于[0-9]。"
             Case 26
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与非数字的字符匹配。等价于[^0-9]。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与非数字的字符匹配。等价于[^0-9]。"
             Case 27
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与分页符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与分页符匹配。"
             Case 28
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与换行符字符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与换行符字符匹配。"
             Case 29
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与回车字符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与回车字符匹配。"
             Case 30
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与任何白字符匹配，包括空格、制表符、分页符等。等价于""[\f\n\r\t\v]""。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与任何白字符匹配，包括空格、制表符、分页符等。等价于""[\f\n\r\t\v]""。"
             Case 31
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与任何非空白的字符匹配。等价于""[^\f\n\r\t\v]""。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与任何非空白的字符匹配。等价于""[^\f\n\r\t\v]""。"
             Case 32
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与制表符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与制表符匹配。"
             Case 33
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与垂直制表符匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与垂直制表符匹配。"
             Case 34
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与任何单词字符匹配，包括下划线。等价于""[A-Za-z0-9_]""。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与任何单词字符匹配，包括下划线。等价于""[A-Za-z0-9_]""。"
             Case 35
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("与任何非单词字符匹配。等价于""[^A-Za-z0-9_]""。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "与任何非单词字符匹配。等价于""[^A-Za-z0-9_]""。"
             Case 36
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配num个，其中num为一个正整数。引用回到记住的匹配。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配num个，其中num为一个正整数。引用回到记住的匹配。"
             Case 37
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配n，其中n是一个八进制换码值。八进制换码值必须是1,2或3个数字长。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配n，其中n是一个八进制换码值。八进制换码值必须是1,2或3个数字长。"
             Case 38
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配n，其中n是一个十六进制的换码值。十六进制换码值必须恰好为两个数字长。")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配n，其中n是一个十六进制的换码值。十六进制换码值必须恰好为两个数字长。"
             Case 41
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("<(\S*?)[^>]*>.*?</\1>|<.*? />" & vbCrLf & ("评注：网上流传的版本太糟糕，上面这个也仅仅能匹配部分，对于复杂的嵌套标记依旧无能为力"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "<(\S*?)[^>]*>.*?</\1>|<.*? />" & vbCrLf & "评注：网上流传的版本太糟糕，上面这个也仅仅能匹配部分，对于复杂的嵌套标记依旧无能为力"
             Case 42
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("href *= *['""]*(\S+)[""']" & ("评注：匹配网页上的链接地址"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "href *= *['""]*(\S+)[""']" & "评注：匹配网页上的链接地址"
             Case 43
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("\<a href *= *['""]*(\S+)[""'].*\>(.[^\<]*)?\</a>" & vbCrLf & ("评注：匹配网页上的链接地址及标题"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "\<a href *= *['""]*(\S+)[""'].*\>(.[^\<]*)?\</a>" & vbCrLf & "评注：匹配网页上的链接地址及标题"
             Case 44
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("[a-zA-z]+://[^\s]*" & vbCrLf & ("评注：网上流传的版本功能很有限，上面这个基本可以满足需求"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "[a-zA-z]+://[^\s]*" & vbCrLf & "评注：网上流传的版本功能很有限，上面这个基本可以满足需求"
             Case 45
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("[a-zA-Z0-9][-a-zA-Z0-9]{0,62}(\.[a-zA-Z0-9][-a-zA-Z0-9]{0,62})+\.?" & vbCrLf & ("评注：一个完整的域名，由根域、顶级域、二级、三级……域名构成，每级域名之间用点分开，每级域名由字母、数字和减号构成（第一个字母不能是减号），不区分大小写，长度不超过63。" & vbCrLf & ("很显然，单独的名字可以由正则表达式[a-zA-Z0-9][-a-zA-Z0-9]{0,62}来匹配，而完整的域名至少包括两个名字（比如google.com，由google和com构成），最后可以有一个表示根域的点（在规范中，最后有一个点的才是完整域名，但一般认为包括两个以上名字的域名也是完整域名，哪怕它后面没有点）。")))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "[a-zA-Z0-9][-a-zA-Z0-9]{0,62}(\.[a-zA-Z0-9][-a-zA-Z0-9]{0,62})+\.?" & vbCrLf & "评注：一个完整的域名，由根域、顶级域、二级、三级……域名构成，每级域名之间用点分开，每级域名由字母、数字和减号构成（第一个字母不能是减号），不区分大小写，长度不超过63。" & vbCrLf & "很显然，单独的名字可以由正则表达式[a-zA-Z0-9][-a-zA-Z0-9]{0,62}来匹配，而完整的域名至少包括两个名字（比如google.com，由google和com构成），最后可以有一个表示根域的点（在规范中，最后有一个点的才是完整域名，但一般认为包括两个以上名字的域名也是完整域名，哪怕它后面没有点）。"
             Case 46
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("\d+\.\d+\.\d+\.\d+" & vbCrLf & ("评注：提取ip地址时有用"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "\d+\.\d+\.\d+\.\d+" & vbCrLf & "评注：提取ip地址时有用"
             Case 47
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("\w+([-+.]\w+)*@\w+([-.]\w+)*\.\w+([-.]\w+)*" & vbCrLf & ("评注：表单验证时很实用"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "\w+([-+.]\w+)*@\w+([-.]\w+)*\.\w+([-.]\w+)*" & vbCrLf & "评注：表单验证时很实用"
             Case 48
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("\<img.*src *= *['""]*(\S+)[""'].*\>" & vbCrLf & ("评注：可用在网页图片提取等地方"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "\<img.*src *= *['""]*(\S+)[""'].*\>" & vbCrLf & "评注：可用在网页图片提取等地方"
             Case 49
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("匹配帐号是否合法(字母开头，允许5-16字节，允许字母数字下划线)：^[a-zA-Z][a-zA-Z0-9_]{4,15}$" & vbCrLf & ("评注：表单验证时很实用"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "匹配帐号是否合法(字母开头，允许5-16字节，允许字母数字下划线)：^[a-zA-Z][a-zA-Z0-9_]{4,15}$" & vbCrLf & "评注：表单验证时很实用"
             Case 50
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("^[a-zA-Z]\w{5,17}$" & vbCrLf & ("评注：密码正确格式为：以字母开头，长度在6-18之间，只能包含字符、数字和下划线。"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "^[a-zA-Z]\w{5,17}$" & vbCrLf & "评注：密码正确格式为：以字母开头，长度在6-18之间，只能包含字符、数字和下划线。"
             Case 52
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("\d{3,4}[\s,-]?\d{7,8}" & vbCrLf & ("评注：匹配形式如 0123-4567890 或 012-34567890"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "\d{3,4}[\s,-]?\d{7,8}" & vbCrLf & "评注：匹配形式如 0123-4567890 或 012-34567890"
             Case 53
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("1[3,4,5,8]\d[\s,-]?\d{4}[\s,-]?\d{4}+" & vbCrLf & ("评注：校验手机号码：必须以数字开头，除数字外，可含有""-"" 或空格"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "1[3,4,5,8]\d[\s,-]?\d{4}[\s,-]?\d{4}+" & vbCrLf & "评注：校验手机号码：必须以数字开头，除数字外，可含有""-"" 或空格"
             Case 54
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("[1-9][0-9]{4,}" & vbCrLf & ("评注：腾讯QQ号从10000开始"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "[1-9][0-9]{4,}" & vbCrLf & "评注：腾讯QQ号从10000开始"
             Case 55
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("[1-9]\d{5}(?!\d)" & vbCrLf & ("评注：中国邮政编码为6位数字"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "[1-9]\d{5}(?!\d)" & vbCrLf & "评注：中国邮政编码为6位数字"
             Case 56
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("[1-9][0-9,X]{14,17}" & vbCrLf & ("评注：中国的身份证为15位或18位"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "[1-9][0-9,X]{14,17}" & vbCrLf & "评注：中国的身份证为15位或18位"
             Case 57
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("^[1-9]\d*$　 　 //匹配正整数" & vbCrLf & ("^-[1-9]\d*$ 　 //匹配负整数" & vbCrLf & ("^-?[1-9]\d*$　　 //匹配整数" & vbCrLf & ("^[1-9]\d*|0$　 //匹配非负整数(正整数 + 0)" & vbCrLf & ("^-[1-9]\d*|0$　　 //匹配非正整数(负整数 + 0)" & vbCrLf & ("^[1-9]\d*\.\d*|0\.\d*[1-9]\d*$　　 //匹配正浮点数" & vbCrLf & ("^-([1-9]\d*\.\d*|0\.\d*[1-9]\d*)$　 //匹配负浮点数" & vbCrLf & ("^-?([1-9]\d*\.\d*|0\.\d*[1-9]\d*|0?\.0+|0)$　 //匹配浮点数" & vbCrLf & ("^[1-9]\d*\.\d*|0\.\d*[1-9]\d*|0?\.0+|0$　　  //匹配非负浮点数(正浮点数 + 0)" & vbCrLf & ("^(-([1-9]\d*\.\d*|0\.\d*[1-9]\d*))|0?\.0+|0$ //匹配非正浮点数(负浮点数 + 0)" & vbCrLf & ("评注：处理大量数据时有用，具体应用时注意修正")))))))))))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "^[1-9]\d*$　 　 //匹配正整数" & vbCrLf & "^-[1-9]\d*$ 　 //匹配负整数" & vbCrLf & "^-?[1-9]\d*$　　 //匹配整数" & vbCrLf & "^[1-9]\d*|0$　 //匹配非负整数(正整数 + 0)" & vbCrLf & "^-[1-9]\d*|0$　　 //匹配非正整数(负整数 + 0)" & vbCrLf & "^[1-9]\d*\.\d*|0\.\d*[1-9]\d*$　　 //匹配正浮点数" & vbCrLf & "^-([1-9]\d*\.\d*|0\.\d*[1-9]\d*)$　 //匹配负浮点数" & vbCrLf & "^-?([1-9]\d*\.\d*|0\.\d*[1-9]\d*|0?\.0+|0)$　 //匹配浮点数" & vbCrLf & "^[1-9]\d*\.\d*|0\.\d*[1-9]\d*|0?\.0+|0$　　  //匹配非负浮点数(正浮点数 + 0)" & vbCrLf & "^(-([1-9]\d*\.\d*|0\.\d*[1-9]\d*))|0?\.0+|0$ //匹配非正浮点数(负浮点数 + 0)" & vbCrLf & "评注：处理大量数据时有用，具体应用时注意修正"
             Case 59
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("[\u4e00-\u9fa5]" & vbCrLf & ("评注：匹配中文还真是个头疼的事，有了这个表达式就好办了"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "[\u4e00-\u9fa5]" & vbCrLf & "评注：匹配中文还真是个头疼的事，有了这个表达式就好办了"
             Case 60
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("包括汉字在内：[^\x00-\xff]" & vbCrLf & ("评注：可以用来计算字符串的长度(一个双字节字符长度计2，ASCII字符计1)"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "包括汉字在内：[^\x00-\xff]" & vbCrLf & "评注：可以用来计算字符串的长度(一个双字节字符长度计2，ASCII字符计1)"
             Case 61
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("\n\s*\r" & vbCrLf & ("评注：可以用来删除空白行"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "\n\s*\r" & vbCrLf & "评注：可以用来删除空白行"
             Case 62
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("^\s*|\s*$" & vbCrLf & ("评注：可以用来删除行首行尾的空白字符(包括空格、制表符、换页符等等)，非常有用的表达式"))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "^\s*|\s*$" & vbCrLf & "评注：可以用来删除行首行尾的空白字符(包括空格、制表符、换页符等等)，非常有用的表达式"
             Case 63
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("^[A-Za-z]+$　　//匹配由26个英文字母组成的字符串" & vbCrLf & ("^[A-Z]+$　　//匹配由26个英文字母的大写组成的字符串" & vbCrLf & ("^[a-z]+$　　//匹配由26个英文字母的小写组成的字符串" & vbCrLf & ("^[A-Za-z0-9]+$　　//匹配由数字和26个英文字母组成的字符串" & vbCrLf & ("^\w+$　　//匹配由数字、26个英文字母或者下划线组成的字符串" & vbCrLf & ("评注：最基本也是最常用的一些表达式"))))))
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "^[A-Za-z]+$　　//匹配由26个英文字母组成的字符串" & vbCrLf & "^[A-Z]+$　　//匹配由26个英文字母的大写组成的字符串" & vbCrLf & "^[a-z]+$　　//匹配由26个英文字母的小写组成的字符串" & vbCrLf & "^[A-Za-z0-9]+$　　//匹配由数字和26个英文字母组成的字符串" & vbCrLf & "^\w+$　　//匹配由数字、26个英文字母或者下划线组成的字符串" & vbCrLf & "评注：最基本也是最常用的一些表达式"
             Case 64
-                Text_Explain.Text = e.Node.Text & vbCrLf & ("----------------") & vbCrLf & ("开始关键字([\s\S]*?)结束关键字")
+                Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "开始关键字([\s\S]*?)结束关键字"
         End Select
     End Sub
     '--------------------------------------------------------执行-12--编码转换
