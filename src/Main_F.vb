@@ -20,7 +20,7 @@ Public Class Main_F
         ' The cap, len and return columns have width 0 and stay hidden. POST_test still reads them
         ' by index 8, 9 and 10.
         With ListView1
-            .View = 1
+            .View = View.Details
             .FullRowSelect = True
             .Columns.Add("No", 40)
             .Columns.Add("URL", 100)
@@ -267,7 +267,7 @@ Public Class Main_F
             ' Clear also drops the columns, so view mode and headers are rebuilt on every match
             ' run.
             .Clear()
-            .View = 1
+            .View = View.Details
             .FullRowSelect = True
             .Columns.Add("No", 40)
             .Columns.Add("匹配文本", 200)
@@ -302,12 +302,12 @@ Public Class Main_F
     End Sub
     '点击节点事件
     Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TreeView1.AfterSelect
-        Dim rrr As Object = New regular
+        Dim r As Object = New regular
         ' The number in the node Name, for example "节点12", picks the text below. Case numbers
         ' follow the designer node names, not the tree order. Category nodes have no case and
         ' leave Text_Explain unchanged.
-        rrr.Initialization(e.Node.Name, "\d+")
-        Dim s As String = rrr.Get_m_value(1)
+        r.Initialization(e.Node.Name, "\d+")
+        Dim s As String = r.Get_m_value(1)
         Select Case CInt(s)
             Case 1
                 Text_Explain.Text = e.Node.Text & vbCrLf & "----------------" & vbCrLf & "将下一个字符标记为特殊字符或字面值。" & vbCrLf & "例如""n""与字符""n""匹配。""\n""与换行符匹配。序列""\\""与""\""匹配对面，""\(""与""(""匹配。"
@@ -527,7 +527,7 @@ Public Class Main_F
             ' Clear removes the columns too, so they are added again in the same order that
             ' Form1_Load uses.
             .Clear()
-            .View = 1
+            .View = View.Details
             .FullRowSelect = True
             .Columns.Add("No", 40)
             .Columns.Add("URL", 100)
