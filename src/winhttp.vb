@@ -405,7 +405,7 @@ Module winhttp
         Debug.Print(temp1)
         ' The text is hashed in the system code page, GBK on a Chinese Windows, as GBKEncode reads it.
         Buffer = System.Text.Encoding.Default.GetBytes(temp1)
-        Hash = CType(System.Security.Cryptography.CryptoConfig.CreateFromName("MD5"), System.Security.Cryptography.HashAlgorithm).ComputeHash(Buffer)
+        Hash = System.Security.Cryptography.MD5.Create().ComputeHash(Buffer)
         tmpByte = ""
         Select Case Code
             ' 16 returns bytes 4 to 11 as 16 lowercase hex digits; any other Code returns all 32.
